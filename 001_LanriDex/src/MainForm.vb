@@ -25,10 +25,12 @@ Public Class MainForm
                     'puts the information in the text box into the string
                     save() 'saves
                     EditorText.Text = "" 'resets box
+                    savepath = ""
                     Me.Text = "untitled - LanriDex"
                     StatusLabel.Text = "Changed to new after error."
                 Case vbNo
                     EditorText.Text = "" 'resets box
+                    savepath = ""
                     Me.Text = "untitled - LanriDex"
                     StatusLabel.Text = "Changed to new after error."
                 Case vbCancel
@@ -54,7 +56,7 @@ Public Class MainForm
 
             ' Starts with an empty document in the same font and size as highlight(), so text
             ' typed before the first pass looks the same.
-            EditorText.Rtf = "{\rtf1\ansi\ansicpg1252\deff0\deflang1033{\fonttbl{\f0\fnil\fcharset0 Lucida Sans Unicode;}}{\colortbl ;\red255\green0\blue0;\red0\green0\blue255;\red0\green128\blue0;\red165\green42\blue42;\red128\green128\blue128;\red173\green216\blue230;}\viewkind4\uc1\pard\f0\fs18 \par}"
+            EditorText.Rtf = "{\rtf1\ansi\ansicpg1252\deff0\deflang1033{\fonttbl{\f0\fnil\fcharset0 Lucida Sans Unicode;}}{\colortbl ;\red255\green0\blue0;\red0\green0\blue255;\red0\green128\blue0;\red165\green42\blue42;\red128\green128\blue128;\red173\green216\blue230;}\viewkind4\uc1\pard\f0\fs18 }"
             If My.Settings.actionvisible = False And My.Settings.libvisible = False Then
                 ' A SplitContainer cannot collapse both its panels, so hiding both side panels
                 ' collapses the outer Panel2 instead.
@@ -237,7 +239,7 @@ Public Class MainForm
         ' The plain text is wrapped in an RTF header whose colour table numbers the colours used
         ' below. Entry 0 is the default, so \cf2 is the second listed colour, red0 green0 blue255.
         ' \fs18 is 9 point, because RTF sizes are in half points.
-        fu = "{\rtf1\ansi\ansicpg1252\deff0\deflang1033{\fonttbl{\f0\fnil\fcharset0 Lucida Sans Unicode;}}{\colortbl ;\red255\green0\blue0;\red0\green0\blue255;\red0\green128\blue0;\red165\green42\blue42;\red128\green128\blue128;\red50\green100\blue180;}\viewkind4\uc1\pard\f0\fs18 " & fu & "\par}"
+        fu = "{\rtf1\ansi\ansicpg1252\deff0\deflang1033{\fonttbl{\f0\fnil\fcharset0 Lucida Sans Unicode;}}{\colortbl ;\red255\green0\blue0;\red0\green0\blue255;\red0\green128\blue0;\red165\green42\blue42;\red128\green128\blue128;\red50\green100\blue180;}\viewkind4\uc1\pard\f0\fs18 " & fu & "}"
         ' A quote after a space starts the \cf3 colour and a quote before a space ends it, so a
         ' string is coloured only when it has a space on each side.
         fu = Replace(fu, " " & Chr(34), "\cf3 " & " " & Chr(34))
@@ -323,6 +325,14 @@ Public Class MainForm
         Me.Enabled = True
         StatusLabel.Text = "Execution Ended"
         IdleTimer.Enabled = True
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
+    Private Sub LOLEXEHelpToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LOLEXEHelpToolStripMenuItem.Click, HelpToolStripButton.Click
+        Shell(My.Application.Info.DirectoryPath & "\LOLEXE.exe", AppWinStyle.NormalFocus)
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
