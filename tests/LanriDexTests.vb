@@ -1,0 +1,78 @@
+Imports System.Drawing
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+Imports LanriDex
+
+Public Class LanriDexTests
+    ''' <summary>
+    ''' Answers every modal dialog that opens (message box or file dialog) with the given result,
+    ''' as a click on that button would.
+    ''' </summary>
+    Private Shared Function AnswerDialogs(ByVal result As DialogResult) As Timer
+        Dim answerer As New Timer With {.Interval = 200}
+        AddHandler answerer.Tick, Sub()
+                                      For Each open As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                          If open.Modal Then open.DialogResult = result
+                                      Next
+                                  End Sub
+        answerer.Start()
+        Return answerer
+    End Function
+
+    <Fact>
+    Public Sub HighlightColoursKeywordAndString()
+        Using form As New MainForm()
+            form.EditorText.Text = "I HAS A X ITZ ""CAT"" "
+            form.highlight()
+            Assert.Equal("I HAS A X ITZ ""CAT"" ", form.EditorText.Text)
+            form.EditorText.Select(0, 7)
+            Assert.Equal(Color.FromArgb(0, 0, 255).ToArgb(), form.EditorText.SelectionColor.ToArgb())
+            form.EditorText.Select(15, 3)
+            Assert.Equal(Color.FromArgb(0, 128, 0).ToArgb(), form.EditorText.SelectionColor.ToArgb())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TypingAddsNoLines()
+        Using form As New MainForm()
+            form.EditorText.Text = "HAI" & vbLf & "LOL X" & vbLf & "KTHXBYE"
+            Dim keyPress As MethodInfo = GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance)
+            For Each typed As Char In "ABC"
+                keyPress.Invoke(form.EditorText, {New KeyPressEventArgs(typed)})
+            Next
+            Assert.Equal("HAI" & vbLf & "LOL X" & vbLf & "KTHXBYE", form.EditorText.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExitClosesTheForm()
+        Dim form As New MainForm()
+        form.ExitToolStripMenuItem.PerformClick()
+        Assert.True(form.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub NewFallbackForgetsTheOldFile()
+        Dim oldFile As String = Path.GetTempFileName()
+        File.WriteAllText(oldFile, "OLD")
+        Dim startedIn As String = Directory.GetCurrentDirectory()
+        Dim noLanriDex As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
+        Directory.CreateDirectory(noLanriDex)
+        Using form As New MainForm(), answerer As Timer = AnswerDialogs(DialogResult.No)
+            GetType(MainForm).GetField("savepath", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(form, oldFile)
+            Directory.SetCurrentDirectory(noLanriDex)
+            Try
+                form.NewToolStripMenuItem.PerformClick()
+            Finally
+                Directory.SetCurrentDirectory(startedIn)
+            End Try
+            Assert.Equal("untitled - LanriDex", form.Text)
+            form.EditorText.Text = "NEW"
+            form.SaveToolStripMenuItem.PerformClick()
+            Assert.Equal("Save Cancelled", form.StatusLabel.Text)
+            Assert.Equal("OLD", File.ReadAllText(oldFile))
+        End Using
+    End Sub
+End Class
