@@ -10,26 +10,36 @@ Public Class filez
         If text.Contains("READFILE ") = True Then
             thing = LolInterpreter.gettext(text, "READFILE """, """ TO ")
             Try
+                Varvalues = LolInterpreter.setval(Varnames, Varvalues, varamt, LolInterpreter.gettext(text, """ TO "), My.Computer.FileSystem.ReadAllText(thing))
             Catch ex As Exception
             End Try
             Return True
         ElseIf text.Contains("WRITEFILE ") = True Then
+            My.Computer.FileSystem.WriteAllText(LolInterpreter.gettext(text, "WRITEFILE """, """ TO "), LolInterpreter.writertextdetector(LolInterpreter.gettext(text, """ TO "), Varnames, Varvalues, varamt), False)
             Return True
         ElseIf text.Contains("COPYFILE ") = True Then
+            My.Computer.FileSystem.CopyFile(LolInterpreter.gettext(text, "COPYFILE """, """ TO "), LolInterpreter.gettext(text, """ TO """, """"))
             Return True
         ElseIf text.Contains("COPYDIR ") = True Then
+            My.Computer.FileSystem.CopyDirectory(LolInterpreter.gettext(text, "COPYDIR """, """ TO "), LolInterpreter.gettext(text, """ TO """, """"))
             Return True
         ElseIf text.Contains("DELDIR ") = True Then
+            My.Computer.FileSystem.DeleteDirectory(LolInterpreter.gettext(text, "DELDIR """, """"), FileIO.DeleteDirectoryOption.DeleteAllContents)
             Return True
         ElseIf text.Contains("DELFILE ") = True Then
+            My.Computer.FileSystem.DeleteFile(LolInterpreter.gettext(text, "DELFILE """, """"))
             Return True
         ElseIf text.Contains("FILEEXISTS ") = True Then
+            Varvalues = LolInterpreter.setval(Varnames, Varvalues, varamt, LolInterpreter.gettext(text, """ TO "), My.Computer.FileSystem.FileExists(LolInterpreter.gettext(text, "FILEEXISTS """, """ TO ")))
             Return True
         ElseIf text.Contains("DIREXISTS ") = True Then
+            Varvalues = LolInterpreter.setval(Varnames, Varvalues, varamt, LolInterpreter.gettext(text, """ TO "), My.Computer.FileSystem.DirectoryExists(LolInterpreter.gettext(text, "DIREXISTS """, """ TO ")))
             Return True
         ElseIf text.Contains("NEWDIR ") = True Then
+            My.Computer.FileSystem.CreateDirectory(LolInterpreter.gettext(text, "NEWDIR """, """"))
             Return True
         ElseIf text.Contains("NEWFILE ") = True Then
+            My.Computer.FileSystem.WriteAllText(LolInterpreter.gettext(text, "NEWFILE """, """"), "", False)
             Return True
         Else
             Return False
