@@ -102,8 +102,7 @@ Module LolInterpreter
                     My.Settings.Save()
                     Console.WriteLine("Setting Saved")
                 ElseIf text = "LOCN" Then
-                    ' This is built from the current directory, not the executable's folder.
-                    Console.WriteLine(CurDir() & "\LOLEXE.exe")
+                    Console.WriteLine(My.Application.Info.DirectoryPath & "\LOLEXE.exe")
                 ElseIf text = "VSN" Then
                     Console.WriteLine("Version: " & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & CInt(My.Application.Info.Version.MajorRevision) & "." & CInt(My.Application.Info.Version.MinorRevision) & "." & My.Application.Info.Version.Build)
                 ElseIf text = "OPNLOL" Then 'This is only for debugging, as it is very specific to my computer
@@ -448,9 +447,8 @@ Module LolInterpreter
                 Dim thisloop As Integer = ttloops + 1
                 ttloops = thisloop
                 olloutput(maybeloop) = "@>>EOF<<@"
-                ' The body repeats until a break line sets looper(thisloop). There is no other
-                ' exit condition here.
-                Do Until looper(thisloop) = True
+                ' The body repeats until a break line sets looper(thisloop), or until GTFO is set.
+                Do Until looper(thisloop) = True Or GTFO
                     subexe(olloutput, vars, Varnames, Varvalues, True, thisloop)
                 Loop
                 ' i lands on the closing line, and the increment at the end of the loop steps past
@@ -502,7 +500,7 @@ Module LolInterpreter
                             End If
                             If ifyarlycounter = 0 And currentlynested = 0 Then
                                 If text(i).Contains("MEBBE ") Then
-                                    Dim mebbespeak As String = gettext(text(i), "MEBBE ")
+                                    Dim mebbespeak As String = gettext(text(i), "MEBBE")
                                     mebbespeak = Replace(mebbespeak, " IZ", "")
                                     If (mebbespeak.Contains("?")) Then mebbespeak = gettext(mebbespeak, "", "?")
                                     If compare(mebbespeak, Varnames, Varvalues, vars) Then
@@ -616,7 +614,7 @@ Module LolInterpreter
             ElseIf text(i).Contains("DO ") Or text(i).Contains(">>> ") Then
                 ' Runs the named block. An unknown name has no effect, because findanddo just
                 ' returns False.
-                findanddo(gettext(text(i), "DO "))
+                findanddo(If(text(i).Contains("DO "), gettext(text(i), "DO "), gettext(text(i), ">>> ")))
             Else
                 Dim shortc As Boolean = False
                 ' Libraries are tried in a fixed order, and the first check that returns True

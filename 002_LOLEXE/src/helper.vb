@@ -17,7 +17,7 @@ Public Class helper
     End Sub
 
     Public Shared Sub time_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) Handles Timer.Elapsed
-        _finished = True
         Timer.Stop()
+        _finished = True
     End Sub
 End Class
