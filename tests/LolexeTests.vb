@@ -4,7 +4,7 @@ Imports Xunit
 Public Class LolexeTests
     ''' <summary>
     ''' Runs LOLEXE.exe on a script written to a new file, feeding it the given input, and returns
-    ''' what it printed.
+    ''' what it printed; it runs from the temporary folder and must end within ten seconds.
     ''' </summary>
     Public Shared Function RunLolexe(ByVal script As String, Optional ByVal input As String = "", Optional ByVal args As String = Nothing) As String
         Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".lols")
@@ -13,12 +13,14 @@ Public Class LolexeTests
         info.UseShellExecute = False
         info.RedirectStandardInput = True
         info.RedirectStandardOutput = True
+        info.WorkingDirectory = Path.GetTempPath()
         Using lolexe As Process = Process.Start(info)
             lolexe.StandardInput.Write(input)
             lolexe.StandardInput.Close()
-            Dim output As String = lolexe.StandardOutput.ReadToEnd()
-            lolexe.WaitForExit()
-            Return output
+            Dim ended As Boolean = lolexe.WaitForExit(10000)
+            If Not ended Then lolexe.Kill()
+            Assert.True(ended, "LOLEXE did not end")
+            Return lolexe.StandardOutput.ReadToEnd()
         End Using
     End Function
 
@@ -46,5 +48,32 @@ Public Class LolexeTests
     Public Sub ReadfileOfMissingFileLeavesVariable()
         Dim missing As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
         Assert.Equal("NONE" & vbLf, RunLolexe("CAN HAS STDIO?" & vbLf & "CAN HAS FILEZ?" & vbLf & "HAI" & vbLf & "I HAS A TXT ITZ ""NONE""" & vbLf & "READFILE """ & missing & """ TO TXT" & vbLf & "LOL TXT" & vbLf & "KTHXBYE"))
+    End Sub
+
+    <Fact>
+    Public Sub MebbeWithIzTakesItsBranch()
+        Assert.Equal("TWO" & vbLf, RunLolexe(String.Join(vbLf, {"CAN HAS STDIO?", "HAI", "I HAS A X ITZ 2", "IZ X LIEK 1? ORLY", "YARLY", "LOL ""ONE""",
+            "MEBBE IZ X LIEK 2?", "LOL ""TWO""", "NOWAY", "LOL ""OTHER""", "KTHX", "KTHXBYE"})))
+    End Sub
+
+    <Fact>
+    Public Sub GtfoInsideLoopEndsProgram()
+        Assert.Equal("ONCE" & vbLf, RunLolexe(String.Join(vbLf, {"CAN HAS STDIO?", "HAI", "IM IN YR LOOP", "LOL ""ONCE""", "GTFO", "IM OUTTA YR LOOP", "LOL ""AFTER""", "KTHXBYE"})))
+    End Sub
+
+    <Fact>
+    Public Sub ArrowsRunNamedBlock()
+        Assert.Equal("GREETINGS" & vbLf, RunLolexe(String.Join(vbLf, {"CAN HAS STDIO?", "HAI", ">>> GREET", "KTHXBYE", "CODE GREET", "LOL ""GREETINGS""", "KTHXCYA"})))
+    End Sub
+
+    <Fact>
+    Public Sub BrbInARowWaitsEachTime()
+        Assert.Equal("DONE" & vbLf, RunLolexe("CAN HAS STDIO?" & vbLf & "CAN HAS MOAR?" & vbLf & "HAI" & vbLf & String.Concat(Enumerable.Repeat("BRB 10" & vbLf, 60)) & "LOL ""DONE""" & vbLf & "KTHXBYE"))
+    End Sub
+
+    <Fact>
+    Public Sub LocnPrintsTheFolderOfLolexe()
+        Dim output As String = RunLolexe("", "LOCN" & vbLf & "EXIT" & vbLf, "")
+        Assert.Contains(vbLf & AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & "\LOLEXE.exe" & vbLf, output)
     End Sub
 End Class
