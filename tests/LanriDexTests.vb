@@ -75,4 +75,19 @@ Public Class LanriDexTests
             Assert.Equal("OLD", File.ReadAllText(oldFile))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub PastingLinesAtTheEndKeepsThem()
+        Using form As New MainForm()
+            form.EditorText.Text = "HAI" & vbLf & "LOL X" & vbLf & "KTHXBYE" & vbLf
+            form.highlight()
+            form.EditorText.Select(0, 10)
+            form.CopyToolStripMenuItem.PerformClick()
+            form.EditorText.Select(17, 0)
+            form.highlight()
+            form.EditorText.SelectedText = vbLf
+            form.PasteToolStripMenuItem.PerformClick()
+            Assert.Equal("HAI" & vbLf & "LOL X" & vbLf & "KTHXBYE" & vbLf & "HAI" & vbLf & "LOL X" & vbLf & vbLf, form.EditorText.Text)
+        End Using
+    End Sub
 End Class

@@ -204,7 +204,7 @@ Public Class MainForm
         IdleTimer.Enabled = True
     End Sub
     Private Sub PasteToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click, PasteToolStripButton.Click, pasteitem.Click
-        EditorText.Paste()
+        EditorText.Paste(DataFormats.GetFormat(DataFormats.Text))
         StatusLabel.Text = "Pasted"
         IdleTimer.Enabled = True
         highlight()
