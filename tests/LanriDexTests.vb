@@ -5,6 +5,9 @@ Imports System.Windows.Forms
 Imports Xunit
 Imports LanriDex
 
+' Both classes share one collection, so they run one after another rather than side by side: the
+' forms' X display sometimes failed to open while LOLEXE processes started and ended.
+<Collection("LanriDex and LOLEXE")>
 Public Class LanriDexTests
     ''' <summary>
     ''' Answers every modal dialog that opens (message box or file dialog) with the given result,

@@ -1,6 +1,7 @@
 Imports System.IO
 Imports Xunit
 
+<Collection("LanriDex and LOLEXE")>
 Public Class LolexeTests
     ''' <summary>
     ''' Runs LOLEXE.exe on a script written to a new file, feeding it the given input, and returns
