@@ -24,6 +24,14 @@ Public Class LanriDexTests
         Return answerer
     End Function
 
+    ''' <summary>
+    ''' Shows the form without main_Load, which would open the test runner's command line as a script.
+    ''' </summary>
+    Private Shared Sub ShowWithoutLoad(ByVal form As MainForm)
+        RemoveHandler form.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), form, "main_Load"), EventHandler)
+        form.Show()
+    End Sub
+
     <Fact>
     Public Sub HighlightColoursKeywordAndString()
         Using form As New MainForm()
@@ -91,6 +99,38 @@ Public Class LanriDexTests
             form.EditorText.SelectedText = vbLf
             form.PasteToolStripMenuItem.PerformClick()
             Assert.Equal("HAI" & vbLf & "LOL X" & vbLf & "KTHXBYE" & vbLf & "HAI" & vbLf & "LOL X" & vbLf & vbLf, form.EditorText.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClosingWithTextSavesWhenAnsweredYes()
+        Dim saved As String = Path.GetTempFileName()
+        Using form As New MainForm(), answerer As Timer = AnswerDialogs(DialogResult.Yes)
+            GetType(MainForm).GetField("savepath", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(form, saved)
+            ShowWithoutLoad(form)
+            form.EditorText.Text = "HAI" & vbLf & "KTHXBYE"
+            form.Close()
+        End Using
+        Assert.Equal("HAI" & vbLf & "KTHXBYE", File.ReadAllText(saved))
+    End Sub
+
+    <Fact>
+    Public Sub ToolbarItemHidesAndShowsTheToolbar()
+        Dim settings As Global.LanriDex.My.MySettings = Global.LanriDex.My.MySettings.Default
+        Dim found As Boolean = settings.toolstripvisible
+        Using form As New MainForm()
+            ShowWithoutLoad(form)
+            Try
+                form.mitbar.PerformClick()
+                Assert.False(form.MainToolStrip.Visible)
+                Assert.False(settings.toolstripvisible)
+                form.mitbar.PerformClick()
+                Assert.True(form.MainToolStrip.Visible)
+                Assert.True(settings.toolstripvisible)
+            Finally
+                settings.toolstripvisible = found
+                settings.Save()
+            End Try
         End Using
     End Sub
 End Class

@@ -77,4 +77,13 @@ Public Class LolexeTests
         Dim output As String = RunLolexe("", "LOCN" & vbLf & "EXIT" & vbLf, "")
         Assert.Contains(vbLf & AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & "\LOLEXE.exe" & vbLf, output)
     End Sub
+
+    <Fact>
+    Public Sub PromptOpensScriptAndRunsLines()
+        Dim name As String = Guid.NewGuid().ToString().ToUpper() & ".LOLS"
+        File.WriteAllText(Path.Combine(Path.GetTempPath(), name), "CAN HAS STDIO?" & vbLf & "HAI" & vbLf & "LOL ""OPENED""" & vbLf & "KTHXBYE")
+        Dim opened As String = RunLolexe("", "OPEN " & name & vbLf & "HELP" & vbLf, "")
+        Assert.EndsWith("OPENED" & vbLf & vbLf, opened)
+        Assert.Contains("LOLEXE\RUN >>>HAI" & vbLf, RunLolexe("", "RUN" & vbLf & "LOL ""HAI""" & vbLf & "EXIT" & vbLf & "EXIT" & vbLf, ""))
+    End Sub
 End Class
