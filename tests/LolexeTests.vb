@@ -27,8 +27,8 @@ Public Class LolexeTests
 
     <Fact>
     Public Sub ScriptPrintsVariableSetByArithmetic()
-        Dim output As String = RunLolexe("CAN HAS STDIO?" & vbLf & "HAI" & vbLf & "I HAS A X ITZ 2 UP 3 TIEMZ 4" & vbLf & "LOL X" & vbLf & "KTHXBYE" & vbLf)
-        Assert.Equal("20" & vbLf, output)
+        Dim output As String = RunLolexe("CAN HAS STDIO?" & vbLf & "HAI" & vbLf & "I HAS A X ITZ 2 UP 3 TIEMZ 4" & vbLf & "LOL X" & vbLf & "I HAS A Y ITZ 2 TIEMZ ((1 UP 2) UP 3)" & vbLf & "LOL Y" & vbLf & "KTHXBYE" & vbLf)
+        Assert.Equal("20" & vbLf & "12" & vbLf, output)
     End Sub
 
     <Fact>
@@ -64,7 +64,7 @@ Public Class LolexeTests
 
     <Fact>
     Public Sub ArrowsRunNamedBlock()
-        Assert.Equal("GREETINGS" & vbLf, RunLolexe(String.Join(vbLf, {"CAN HAS STDIO?", "HAI", ">>> GREET", "KTHXBYE", "CODE GREET", "LOL ""GREETINGS""", "KTHXCYA"})))
+        Assert.Equal("GREETINGS" & vbLf & "AGAIN" & vbLf, RunLolexe(String.Join(vbLf, {"CAN HAS STDIO?", "HAI", ">>> GREET", "KTHXBYE", "CODE GREET", "LOL ""GREETINGS""", "IZ 1 LIEK 1? LOL ""AGAIN""", "KTHXCYA"})))
     End Sub
 
     <Fact>
@@ -84,6 +84,6 @@ Public Class LolexeTests
         File.WriteAllText(Path.Combine(Path.GetTempPath(), name), "CAN HAS STDIO?" & vbLf & "HAI" & vbLf & "LOL ""OPENED""" & vbLf & "KTHXBYE")
         Dim opened As String = RunLolexe("", "OPEN " & name & vbLf & "HELP" & vbLf, "")
         Assert.EndsWith("OPENED" & vbLf & vbLf, opened)
-        Assert.Contains("LOLEXE\RUN >>>HAI" & vbLf, RunLolexe("", "RUN" & vbLf & "LOL ""HAI""" & vbLf & "EXIT" & vbLf & "EXIT" & vbLf, ""))
+        Assert.Contains("LOLEXE\RUN >>>HAI" & vbLf, RunLolexe("", "RUN" & vbLf & "I HAS A X ITZ Y UP 1" & vbLf & "LOL ""HAI""" & vbLf & "EXIT" & vbLf & "EXIT" & vbLf, ""))
     End Sub
 End Class

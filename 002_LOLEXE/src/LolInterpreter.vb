@@ -159,7 +159,13 @@ Module LolInterpreter
                         canhave(4) = True
                         canhave(5) = True
                         canhave(6) = True
-                        subexe(trying, 0, dontmind, dontmind)
+                        ' An error ends only this line, as it would end a script, and the prompt
+                        ' goes on.
+                        Try
+                            subexe(trying, 0, dontmind, dontmind)
+                        Catch ex As Exception
+                            Console.Write(ex.Message)
+                        End Try
                         canhave(0) = False
                         canhave(1) = False
                         canhave(2) = False
@@ -399,7 +405,7 @@ Module LolInterpreter
                     ' The line is stored before the LOLOL check so that the check can rewrite it.
                     ' The closing IM OUTTA YR line ends up as the last body line.
                     olloutput(maybeloop) = text(i2)
-                    If text(i2).Contains("LOLOL") Then
+                    If text(i2).Contains("LOLOL") Or text(i2) = "LOL" Then
                         ' A LOLOL line closes several levels at once, (length - 1) / 2 of them:
                         ' "LOL" closes one and "LOLOL" closes two.
                         Dim catis As Integer = (text(i2).Length - 1) / 2
@@ -426,6 +432,7 @@ Module LolInterpreter
                                         catis = catis - 1
                                         lol = lol & "OL"
                                     Loop
+                                    olloutput(maybeloop) = lol
                                 End If
                             End If
                         End If
@@ -891,9 +898,12 @@ Module LolInterpreter
         text = Replace(text, "(", "> ")
         text = Replace(text, ")", " <")
         Do Until Not text.Contains(">") And Not text.Contains("<")
-            ' Each pass swaps the first parenthesised group, now marked as "> ... <", for its
-            ' value. Example: "2 TIEMZ (1 UP 3)" becomes "2 * > 1 + 3 <", then "2 * 4".
-            text = Replace(text, ">" & gettext(text, ">", "<") & "<", domath(gettext(text, ">", "<"), Varnames, Varvalues, varamt), 1, 1)
+            ' Each pass swaps the innermost parenthesised group, now marked as "> ... <", for its
+            ' value: the text between the first closer and the last opener before it. Example:
+            ' "2 TIEMZ (1 UP 3)" becomes "2 * > 1 + 3 <", then "2 * 4".
+            Dim inner As String = gettext(text, "", "<")
+            inner = inner.Substring(InStrRev(inner, ">"))
+            text = Replace(text, ">" & inner & "<", domath(inner, Varnames, Varvalues, varamt), 1, 1)
         Loop
         Dim howmuch As Integer
         Dim lastresult As Object = 0
@@ -994,14 +1004,14 @@ Module LolInterpreter
         Dim counter As Integer = 0
         Dim begin As Integer = dostart(currentaction)
         Dim finish As Integer = doend(currentaction)
-        ' Copies from the CODE line up to, but not including, the KTHXCYA line. The sentinel goes
-        ' one slot past the end, so the gap stays Nothing, which subexe turns into "".
+        ' Copies from the CODE line up to, but not including, the KTHXCYA line, with the sentinel
+        ' right after the last line copied.
         Do Until begin = finish
             torun(counter) = wholetext(begin)
             begin = begin + 1
             counter = counter + 1
         Loop
-        torun(counter + 1) = "@>>EOF<<@"
+        torun(counter) = "@>>EOF<<@"
         ' The block sees only the first vars slots, which hold APPVAR variables. Names declared
         ' with I HAS A elsewhere lie beyond that count.
         subexe(torun, vars, strname, strvar)
