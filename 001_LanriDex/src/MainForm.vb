@@ -14,9 +14,9 @@ Public Class MainForm
     Private Sub NewToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewToolStripMenuItem.Click, NewToolStripButton.Click
         IdleTimer.Enabled = True
         Try
-            ' The new instance is looked for in the current directory. If it cannot be started,
+            ' The new instance is started from the program's own folder. If it cannot be started,
             ' the Catch clears this window instead.
-            Shell(My.Computer.FileSystem.CurrentDirectory.ToString & "\LanriDex.exe", AppWinStyle.NormalFocus)
+            Shell(My.Application.Info.DirectoryPath & "\LanriDex.exe", AppWinStyle.NormalFocus)
             StatusLabel.Text = "Opened new instance of LanriDex"
         Catch
             StatusLabel.Text = "Error opening new instance, changing to reload"
@@ -133,6 +133,8 @@ Public Class MainForm
             Case vbYes
                 'puts the information in the text box into the string
                 save() 'saves
+                ' A cancelled save leaves no path, and then nothing is opened over the unsaved text.
+                If savepath = "" Then Exit Sub
                 StatusLabel.Text = "Shown file opener"
                 IdleTimer.Enabled = True
                 OpenFileDialog1.CheckFileExists = True
@@ -167,7 +169,8 @@ Public Class MainForm
             Case vbCancel
                 StatusLabel.Text = "Canceled Open"
         End Select
-        ' Runs in every case, including Cancel, to recolour whatever is now in the box.
+        ' Runs in every case but a cancelled save, including Cancel, to recolour whatever is now
+        ' in the box.
         highlight()
     End Sub
     Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
@@ -180,12 +183,16 @@ Public Class MainForm
         SaveDialog.ShowDialog()
         StatusLabel.Text = "Save File as..."
         If Not SaveDialog.FileName = "" Then
-            Dim writer As System.IO.StreamWriter
-            writer = My.Computer.FileSystem.OpenTextFileWriter(SaveDialog.FileName, False)
-            writer.Write(words)
-            writer.Close()
-            Me.Text = SaveDialog.FileName & " - LanriDex"
-            StatusLabel.Text = "Saved"
+            Try
+                Dim writer As System.IO.StreamWriter
+                writer = My.Computer.FileSystem.OpenTextFileWriter(SaveDialog.FileName, False)
+                writer.Write(words)
+                writer.Close()
+                Me.Text = SaveDialog.FileName & " - LanriDex"
+                StatusLabel.Text = "Saved"
+            Catch ex As Exception
+                MsgBox(ex.Message)
+            End Try
         End If
         ' Runs even when the dialog was cancelled. That leaves savepath empty, so the next Save
         ' asks for a path.
@@ -229,8 +236,9 @@ Public Class MainForm
     End Sub
     Sub highlight()
         ' Assigning Rtf below replaces the whole content and moves the caret, so the caret
-        ' position is kept here and put back at the end; a selection length is not kept.
+        ' position and the selection length are kept here and put back at the end.
         Dim xs As Integer = EditorText.SelectionStart
+        Dim xl As Integer = EditorText.SelectionLength
         Dim fu As String = EditorText.Text
         Dim var As Boolean = False
         ' Tested on the plain text before any markup is added. The STDIO keywords below are
@@ -283,16 +291,15 @@ Public Class MainForm
             fu = Replace(fu, "MEHTEXT", "\cf4 MEHTEXT\cf0 ")
         End If
         fu = Replace(fu, "LIEK", "\cf2 LIEK\cf0 ")
-        ' This line and the SAME line below also change the spelling, to LIEK and SAEM, in the
-        ' editor text itself, because the result replaces the box content.
-        fu = Replace(fu, "LIKE", "\cf2 LIEK\cf0 ")
+        fu = Replace(fu, "LIKE", "\cf2 LIKE\cf0 ")
         fu = Replace(fu, "UP", "\cf2 UP\cf0 ")
         fu = Replace(fu, "BIGGER THAN", "\cf2 BIGGER THAN\cf0 ")
         fu = Replace(fu, "BIGR THAN", "\cf2 BIGR THAN\cf0 ")
         fu = Replace(fu, "SMLR THAN", "\cf2 SMLR THAN\cf0 ")
         fu = Replace(fu, "SMALLER THAN", "\cf2 SMALLER THAN\cf0 ")
-        fu = Replace(fu, "SAME", "\cf2 SAEM\cf0 ")
-        fu = Replace(fu, "DOWN", "\cf2 DOWN\cf0 ")
+        fu = Replace(fu, "SAME", "\cf2 SAME\cf0 ")
+        ' The DO rule above has already split DOWN, so its marked form is matched here.
+        fu = Replace(fu, "\cf6 DO\cf0 WN", "\cf2 DOWN\cf0 ")
         fu = Replace(fu, "NERFZ", "\cf2 NERFZ\cf0 ")
         fu = Replace(fu, "TIEMZ", "\cf2 TIEMZ\cf0 ")
         fu = Replace(fu, "MULTIPLIEZ", "\cf2 MULTIPLIEZ\cf0 ")
@@ -304,6 +311,7 @@ Public Class MainForm
         fu = Replace(fu, "BTW", "\cf5 BTW")
         EditorText.Rtf = fu
         EditorText.SelectionStart = xs
+        EditorText.SelectionLength = xl
     End Sub
     Private Sub ExecuteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExecuteToolStripMenuItem.Click
         StatusLabel.Text = "Writing File..."
@@ -317,7 +325,12 @@ Public Class MainForm
         Me.Enabled = False
         ' Wait is True, so this blocks until the interpreter exits. The path is quoted in case the
         ' Documents folder contains spaces.
-        Shell(My.Application.Info.DirectoryPath & "\LOLEXE.exe " & Chr(34) & My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\LanriDex_file.lols" & Chr(34), AppWinStyle.NormalFocus, True)
+        ' An interpreter that cannot be started is reported, and the copy is still deleted below.
+        Try
+            Shell(My.Application.Info.DirectoryPath & "\LOLEXE.exe " & Chr(34) & My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\LanriDex_file.lols" & Chr(34), AppWinStyle.NormalFocus, True)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
         ' Deleted only if it still exists, so a missing copy raises no error.
         If My.Computer.FileSystem.FileExists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\LanriDex_file.lols") Then
             My.Computer.FileSystem.DeleteFile(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\LanriDex_file.lols")
