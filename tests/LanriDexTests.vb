@@ -134,10 +134,13 @@ Public Class LanriDexTests
     End Sub
 
     <Fact>
-    Public Sub ExecuteWithoutLolexeReportsItAndCleansUp()
+    Public Sub ExecuteAndHelpWithoutLolexeReportIt()
         Using form As New MainForm(), answerer As Timer = AnswerDialogs(DialogResult.OK)
             form.EditorText.Text = "HAI" & vbLf & "KTHXBYE"
-            WithoutProgram("LOLEXE.exe", Sub() form.ExecuteToolStripMenuItem.PerformClick())
+            WithoutProgram("LOLEXE.exe", Sub()
+                                             form.ExecuteToolStripMenuItem.PerformClick()
+                                             form.LOLEXEHelpToolStripMenuItem.PerformClick()
+                                         End Sub)
             Assert.True(form.Enabled)
             Assert.False(File.Exists(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "LanriDex_file.lols")))
         End Using

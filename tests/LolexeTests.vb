@@ -85,5 +85,6 @@ Public Class LolexeTests
         Dim opened As String = RunLolexe("", "OPEN " & name & vbLf & "HELP" & vbLf, "")
         Assert.EndsWith("OPENED" & vbLf & vbLf, opened)
         Assert.Contains("LOLEXE\RUN >>>HAI" & vbLf, RunLolexe("", "RUN" & vbLf & "I HAS A X ITZ Y UP 1" & vbLf & "LOL ""HAI""" & vbLf & "EXIT" & vbLf & "EXIT" & vbLf, ""))
+        Assert.EndsWith("LOLEXE\RUN >>>" & vbLf & "LOLEXE >>>" & vbLf & vbLf, RunLolexe("", "RUN" & vbLf, ""))
     End Sub
 End Class

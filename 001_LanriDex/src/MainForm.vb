@@ -345,7 +345,11 @@ Public Class MainForm
     End Sub
 
     Private Sub LOLEXEHelpToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LOLEXEHelpToolStripMenuItem.Click, HelpToolStripButton.Click
-        Shell(My.Application.Info.DirectoryPath & "\LOLEXE.exe", AppWinStyle.NormalFocus)
+        Try
+            Shell(My.Application.Info.DirectoryPath & "\LOLEXE.exe", AppWinStyle.NormalFocus)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click

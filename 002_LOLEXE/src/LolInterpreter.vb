@@ -82,8 +82,9 @@ Module LolInterpreter
             Console.WriteLine("Type HELP for an index of commands.")
             Do Until EXITT 'Please optimize this, for the love of God
                 Console.Write("LOLEXE >>>")
-                ' Input is uppercased, so prompt commands and OPEN paths are case-insensitive.
-                Dim text As String = Console.ReadLine().ToUpper
+                ' Input is uppercased, so prompt commands and OPEN paths are case-insensitive. The
+                ' end of the input counts as EXIT, here and in RUN mode.
+                Dim text As String = If(Console.ReadLine(), "EXIT").ToUpper
                 Console.WriteLine()
                 If text = "HELP" Then
                     Console.WriteLine("OPEN &location- Executes the file at the location &location")
@@ -147,7 +148,7 @@ Module LolInterpreter
                     Do Until text = "EXIT"
                         Console.WriteLine()
                         Console.Write("LOLEXE\RUN >>>")
-                        text = Console.ReadLine().ToUpper
+                        text = If(Console.ReadLine(), "EXIT").ToUpper
                         Dim trying() As String = {text, "@>>EOF<<@"}
                         ' dontmind is new for each line, so variables do not carry over between
                         ' RUN lines. It has 11 slots.
