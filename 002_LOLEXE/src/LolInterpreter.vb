@@ -105,7 +105,7 @@ Module LolInterpreter
                 ElseIf text = "LOCN" Then
                     Console.WriteLine(My.Application.Info.DirectoryPath & "\LOLEXE.exe")
                 ElseIf text = "VSN" Then
-                    Console.WriteLine("Version: " & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & CInt(My.Application.Info.Version.MajorRevision) & "." & CInt(My.Application.Info.Version.MinorRevision) & "." & My.Application.Info.Version.Build)
+                    Console.WriteLine("Version: " & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.MajorRevision & "." & My.Application.Info.Version.MinorRevision & "." & My.Application.Info.Version.Build)
                 ElseIf text = "OPNLOL" Then 'This is only for debugging, as it is very specific to my computer
                     ' Available only with a debugger attached.
                     If Debugger.IsAttached Then
@@ -191,7 +191,6 @@ Module LolInterpreter
         Console.CursorVisible = False
         Dim a As Integer
         Dim reader As StreamReader
-        Dim line As String
         Dim store(99999) As String
         a = 0
         fileLocation = Replace(fileLocation, """", "")
@@ -410,7 +409,6 @@ Module LolInterpreter
                         ' A LOLOL line closes several levels at once, (length - 1) / 2 of them:
                         ' "LOL" closes one and "LOLOL" closes two.
                         Dim catis As Integer = (text(i2).Length - 1) / 2
-                        Dim cati As Integer = 0
                         Do Until catis = 0 Or currentifstatement = 0
                             currentifstatement = currentifstatement - 1
                             catis = catis - 1
@@ -704,7 +702,6 @@ Module LolInterpreter
     ''' </summary>
     Function compare(ByVal text As String, ByVal Varnames() As String, ByVal Varvalues() As String, ByVal varamt As Integer) As Boolean
         'TO BE USED WITH IF STATEMENTS AND MORE
-        Dim tobecompared As String
         Dim comparedto As String = Nothing
         Dim stringcompare As String = Nothing
         If text.Contains(" LIEK ") Then
@@ -906,7 +903,6 @@ Module LolInterpreter
             inner = inner.Substring(InStrRev(inner, ">"))
             text = Replace(text, ">" & inner & "<", domath(inner, Varnames, Varvalues, varamt), 1, 1)
         Loop
-        Dim howmuch As Integer
         Dim lastresult As Object = 0
         Dim leftvar As String
         Dim operation As String
@@ -914,8 +910,6 @@ Module LolInterpreter
         Dim righthand As Integer
         Dim lefthand As Integer
         Dim good As Boolean = False
-        Dim holder As String
-        howmuch = 0
         If text.StartsWith(" ") Then text = Replace(text, " ", "", 1, 1)
         If text.EndsWith(" ") Then text = text.Remove(text.Length - 1, 1)
         ' A single integer or a single variable name is returned directly, and a variable's stored
@@ -947,10 +941,9 @@ Module LolInterpreter
                 End If
                 righthand = Convert.ToInt32(rightvar)
                 lefthand = Convert.ToInt32(leftvar)
-                holder = operation
                 ' An operator not listed here leaves lefthand unchanged, so the right operand is
                 ' dropped. Integer arithmetic is overflow-checked and throws when it overflows.
-                Select Case holder
+                Select Case operation
                     Case "+"
                         lefthand = lefthand + righthand
                     Case "-"
@@ -980,12 +973,7 @@ Module LolInterpreter
     ''' Returns False when nothing matches.
     ''' </summary>
     Function findanddo(ByVal name As String, Optional ByVal isaction As Boolean = False) As Boolean 'returns true if it did the code, false if didn't
-        Dim dowhere As Boolean = False
-        Dim whattodo As String
         Dim currentaction As Integer = 0
-        Dim currentpwnt As Integer = 0
-        Dim prover As Integer
-        Dim where As Integer
         If isaction Then
             Do Until actionname(currentaction) = name Or currentaction = actionamt
                 currentaction = currentaction + 1
