@@ -149,7 +149,7 @@ Module LolInterpreter
                         Console.WriteLine()
                         Console.Write("LOLEXE\RUN >>>")
                         text = If(Console.ReadLine(), "EXIT").ToUpper
-                        Dim trying() As String = {text, "@>>EOF<<@"}
+                        Dim lineprogram() As String = {text, "@>>EOF<<@"}
                         ' dontmind is new for each line, so variables do not carry over between
                         ' RUN lines. It has 11 slots.
                         Dim dontmind(10) As String
@@ -163,7 +163,7 @@ Module LolInterpreter
                         ' An error ends only this line, as it would end a script, and the prompt
                         ' goes on.
                         Try
-                            subexe(trying, 0, dontmind, dontmind)
+                            subexe(lineprogram, 0, dontmind, dontmind)
                         Catch ex As Exception
                             Console.Write(ex.Message)
                         End Try
@@ -270,22 +270,22 @@ Module LolInterpreter
                 End If
                 i = i + 1
             Loop
-            Dim t As Integer = 0 'Standard is the PROGRAM's int, holding the length of the progrma. i is the user's int, holding the current line executed. Exceptions should be caught.
+            Dim programlength As Integer = 0 'programlength is the PROGRAM's int, holding the length of the progrma. i is the user's int, holding the current line executed. Exceptions should be caught.
             Do Until text(i) = "@>>EOF<<@" Or text(i) = "KTHXBYE" 'Repeat all the way throught the code, or until end of file or KTHXBYE
-                ' t never passes i, so copying down only overwrites lines already read. The HAI
-                ' line becomes the first body line. Each enabled library may rewrite the line at t
-                ' before it runs.
-                text(t) = text(i)
-                If canhave(0) = True Then text = stdio.replacer(text, t)
-                If canhave(1) = True Then text = filez.replacer(text, t)
-                If canhave(2) = True Then text = interwebz.replacer(text, t)
-                If canhave(3) = True Then text = MiscCommands.replacer(text, t)
-                If canhave(4) = True Then text = NewCommands.replacer(text, t)
-                If canhave(5) = True Then text = stringz.replacer(text, t)
-                t = t + 1
+                ' programlength never passes i, so copying down only overwrites lines already read.
+                ' The HAI line becomes the first body line. Each enabled library may rewrite the line
+                ' at programlength before it runs.
+                text(programlength) = text(i)
+                If canhave(0) = True Then text = stdio.replacer(text, programlength)
+                If canhave(1) = True Then text = filez.replacer(text, programlength)
+                If canhave(2) = True Then text = interwebz.replacer(text, programlength)
+                If canhave(3) = True Then text = MiscCommands.replacer(text, programlength)
+                If canhave(4) = True Then text = NewCommands.replacer(text, programlength)
+                If canhave(5) = True Then text = stringz.replacer(text, programlength)
+                programlength = programlength + 1
                 i = i + 1
             Loop
-            text(t) = "@>>EOF<<@"
+            text(programlength) = "@>>EOF<<@"
             ' The body runs with the module variable count and arrays, so APPVAR variables are
             ' visible to it.
             subexe(text, vars, strname, strvar)
@@ -384,16 +384,16 @@ Module LolInterpreter
             ElseIf text(i).Contains("IM IN YR ") Then
                 Dim i2 As Integer = i
                 Dim currentloops As Integer = 0
-                Dim maybeloop As Integer = 0
+                Dim bodylength As Integer = 0
                 Dim ifstatements As Integer = 0
                 Dim ifholder(999) As Integer
-                Dim olloutput(9999) As String
-                Dim thecatis As Boolean = False
+                Dim loopbody(9999) As String
+                Dim closedbylol As Boolean = False
                 Dim currentifstatement As Integer = 0
                 ' Collects the loop body up to the IM OUTTA YR that matches this loop, counting
                 ' nested loops and ifs on the way. ifholder records each open construct as 0 for a
                 ' loop or 1 for an if.
-                Do Until (text(i2).Contains("IM OUTTA YR ") And currentloops = 0) Or text(i2) = "@>>EOF<<@" Or thecatis
+                Do Until (text(i2).Contains("IM OUTTA YR ") And currentloops = 0) Or text(i2) = "@>>EOF<<@" Or closedbylol
                     If text(i2).Contains("IM OUTTA YR ") And currentloops > 0 Then
                         currentloops = currentloops - 1
                         currentifstatement = currentifstatement - 1
@@ -404,39 +404,39 @@ Module LolInterpreter
                     i2 = i2 + 1
                     ' The line is stored before the LOLOL check so that the check can rewrite it.
                     ' The closing IM OUTTA YR line ends up as the last body line.
-                    olloutput(maybeloop) = text(i2)
+                    loopbody(bodylength) = text(i2)
                     If text(i2).Contains("LOLOL") Or text(i2) = "LOL" Then
                         ' A LOLOL line closes several levels at once, (length - 1) / 2 of them:
                         ' "LOL" closes one and "LOLOL" closes two.
-                        Dim catis As Integer = (text(i2).Length - 1) / 2
-                        Do Until catis = 0 Or currentifstatement = 0
+                        Dim levelstoclose As Integer = (text(i2).Length - 1) / 2
+                        Do Until levelstoclose = 0 Or currentifstatement = 0
                             currentifstatement = currentifstatement - 1
-                            catis = catis - 1
+                            levelstoclose = levelstoclose - 1
                             If ifholder(currentifstatement) = 1 Then ifstatements = ifstatements - 1
                             If ifholder(currentifstatement) = 0 Then currentloops = currentloops - 1
                         Loop
                         If currentloops = 0 Then
-                            thecatis = True
-                            If catis > 0 Then
-                                If catis = 1 Then
+                            closedbylol = True
+                            If levelstoclose > 0 Then
+                                If levelstoclose = 1 Then
                                     If ifholder(0) = 1 Then
-                                        olloutput(maybeloop) = "KTHX"
+                                        loopbody(bodylength) = "KTHX"
                                     ElseIf ifholder(0) = 0 Then
-                                        olloutput(maybeloop) = "IM OUTTA YR LOOP"
+                                        loopbody(bodylength) = "IM OUTTA YR LOOP"
                                     End If
                                 Else
-                                    catis = catis - 1
+                                    levelstoclose = levelstoclose - 1
                                     Dim lol As String = "LOL"
-                                    Do Until catis = 0
-                                        catis = catis - 1
+                                    Do Until levelstoclose = 0
+                                        levelstoclose = levelstoclose - 1
                                         lol = lol & "OL"
                                     Loop
-                                    olloutput(maybeloop) = lol
+                                    loopbody(bodylength) = lol
                                 End If
                             End If
                         End If
                     End If
-                    maybeloop = maybeloop + 1
+                    bodylength = bodylength + 1
                     If text(i2).Contains("IM IN YR ") Then
                         currentloops = currentloops + 1
                         ifholder(currentifstatement) = 0
@@ -452,10 +452,10 @@ Module LolInterpreter
                 ' flag clear.
                 Dim thisloop As Integer = ttloops + 1
                 ttloops = thisloop
-                olloutput(maybeloop) = "@>>EOF<<@"
+                loopbody(bodylength) = "@>>EOF<<@"
                 ' The body repeats until a break line sets looper(thisloop), or until GTFO is set.
                 Do Until looper(thisloop) = True Or GTFO
-                    subexe(olloutput, vars, Varnames, Varvalues, True, thisloop)
+                    subexe(loopbody, vars, Varnames, Varvalues, True, thisloop)
                 Loop
                 ' i lands on the closing line, and the increment at the end of the loop steps past
                 ' it.
@@ -464,20 +464,20 @@ Module LolInterpreter
             ElseIf text(i).Contains("IZ ") And text(i).Contains("?") And Not text(i).Contains("MEBBE") And Not text(i).Contains("WTF") Then 'Is it an if statement? Could be either ORLY or normal if...
                 'If ORLY, make sure it has a yarly and/or noway. I stronly doubt anyone will use Elseif, so I won't worry about that. isn't in normal if. (Checks only oto mebbe because there is no mebbe in normal if)
                 'If it DOES have a yarly/noway, go down until end of orly to read through any other nested ifs or inner loops in utill you reach the end of the orly If and print it. If it doesn't, then everything else is read like normal if
-                Dim ordifyarlytoend As String = gettext(text(i), "IZ", "?")
+                Dim condition As String = gettext(text(i), "IZ", "?")
                 ' The condition is the text between "IZ" and "?", so it keeps a leading space,
                 ' which compare strips. A trailing " ORLY" is cut off.
-                Dim isorly As Boolean = ordifyarlytoend.Contains(" ORLY")
-                If isorly Then ordifyarlytoend = gettext(ordifyarlytoend, "", " ORLY")
+                Dim isorly As Boolean = condition.Contains(" ORLY")
+                If isorly Then condition = gettext(condition, "", " ORLY")
                 ' Without YARLY on the next line, this is the one-line form. The statement after
                 ' "? " runs as its own one-line program when the condition holds.
                 If Not text(i + 1).Contains("YARLY") Then   'does NOT have a yarly
-                    Dim isthetruecheck As Boolean = compare(ordifyarlytoend, Varnames, Varvalues, vars)
+                    Dim isthetruecheck As Boolean = compare(condition, Varnames, Varvalues, vars)
                     If isthetruecheck Then
-                        Dim matters(1) As String
-                        matters(0) = gettext(text(i), "? ")
-                        matters(1) = "@>>EOF<<@"
-                        subexe(matters, vars, Varnames, Varvalues, isloop, loopnum)
+                        Dim lineprogram(1) As String
+                        lineprogram(0) = gettext(text(i), "? ")
+                        lineprogram(1) = "@>>EOF<<@"
+                        subexe(lineprogram, vars, Varnames, Varvalues, isloop, loopnum)
                     End If
                 Else 'has a yarly: is an orly
                     Dim orlybase As Integer = i
@@ -488,7 +488,7 @@ Module LolInterpreter
                     Dim makepart As Integer = 0
                     ' On a true condition, i moves onto the YARLY line, so collection starts just
                     ' after it.
-                    If compare(ordifyarlytoend, Varnames, Varvalues, vars) Then
+                    If compare(condition, Varnames, Varvalues, vars) Then
                         truth = True
                         i = i + 1
                     Else
@@ -506,10 +506,10 @@ Module LolInterpreter
                             End If
                             If ifyarlycounter = 0 And currentlynested = 0 Then
                                 If text(i).Contains("MEBBE ") Then
-                                    Dim mebbespeak As String = gettext(text(i), "MEBBE")
-                                    mebbespeak = Replace(mebbespeak, " IZ", "")
-                                    If (mebbespeak.Contains("?")) Then mebbespeak = gettext(mebbespeak, "", "?")
-                                    If compare(mebbespeak, Varnames, Varvalues, vars) Then
+                                    Dim mebbecondition As String = gettext(text(i), "MEBBE")
+                                    mebbecondition = Replace(mebbecondition, " IZ", "")
+                                    If (mebbecondition.Contains("?")) Then mebbecondition = gettext(mebbecondition, "", "?")
+                                    If compare(mebbecondition, Varnames, Varvalues, vars) Then
                                         truth = True
                                         Exit Do
                                     End If

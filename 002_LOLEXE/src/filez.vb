@@ -6,11 +6,11 @@ Public Class filez
     ''' one of the file command words.
     ''' </summary>
     Public Shared Function check(ByVal Varnames As String(), ByVal Varvalues As String(), ByVal varamt As Integer, ByVal text As String)
-        Dim thing As String
+        Dim filepath As String
         If text.Contains("READFILE ") = True Then
-            thing = LolInterpreter.gettext(text, "READFILE """, """ TO ")
+            filepath = LolInterpreter.gettext(text, "READFILE """, """ TO ")
             Try
-                Varvalues = LolInterpreter.setval(Varnames, Varvalues, varamt, LolInterpreter.gettext(text, """ TO "), My.Computer.FileSystem.ReadAllText(thing))
+                Varvalues = LolInterpreter.setval(Varnames, Varvalues, varamt, LolInterpreter.gettext(text, """ TO "), My.Computer.FileSystem.ReadAllText(filepath))
             Catch ex As Exception
             End Try
             Return True

@@ -6,7 +6,7 @@ Public Class stdio
     ''' LOL branch.
     ''' </summary>
     Public Shared Function check(ByVal Varnames As String(), ByVal Varvalues As String(), ByVal varamt As Integer, ByVal text As String)
-        Dim thing As String
+        Dim typed As String
         If text.Contains("MEHTEXT ") = True Then
             System.Console.Title = LolInterpreter.writertextdetector(LolInterpreter.gettext(text, "MEHTEXT ", ""), Varnames, Varvalues, varamt)
             Return True
@@ -23,9 +23,9 @@ Public Class stdio
         ElseIf text.Contains("GIMMEH ") = True Then
             ' The cursor is shown only while waiting for input and hidden again afterwards.
             System.Console.CursorVisible = True
-            thing = System.Console.ReadLine()
+            typed = System.Console.ReadLine()
             System.Console.CursorVisible = False
-            Varvalues = LolInterpreter.setval(Varnames, Varvalues, varamt, LolInterpreter.gettext(text, "GIMMEH ", ""), thing)
+            Varvalues = LolInterpreter.setval(Varnames, Varvalues, varamt, LolInterpreter.gettext(text, "GIMMEH ", ""), typed)
             Return True
         Else
             Return False
