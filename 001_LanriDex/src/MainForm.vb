@@ -237,81 +237,81 @@ Public Class MainForm
     Sub highlight()
         ' Assigning Rtf below replaces the whole content and moves the caret, so the caret
         ' position and the selection length are kept here and put back at the end.
-        Dim xs As Integer = EditorText.SelectionStart
-        Dim xl As Integer = EditorText.SelectionLength
-        Dim fu As String = EditorText.Text
-        Dim var As Boolean = False
+        Dim selstart As Integer = EditorText.SelectionStart
+        Dim sellength As Integer = EditorText.SelectionLength
+        Dim rtf As String = EditorText.Text
+        Dim hasstdio As Boolean = False
         ' Tested on the plain text before any markup is added. The STDIO keywords below are
         ' coloured only when the script contains this exact text.
-        If fu.Contains("CAN HAS STDIO?") Then var = True
+        If rtf.Contains("CAN HAS STDIO?") Then hasstdio = True
         ' The plain text is wrapped in an RTF header whose colour table numbers the colours used
         ' below. Entry 0 is the default, so \cf2 is the second listed colour, red0 green0 blue255.
         ' \fs18 is 9 point, because RTF sizes are in half points.
-        fu = "{\rtf1\ansi\ansicpg1252\deff0\deflang1033{\fonttbl{\f0\fnil\fcharset0 Lucida Sans Unicode;}}{\colortbl ;\red255\green0\blue0;\red0\green0\blue255;\red0\green128\blue0;\red165\green42\blue42;\red128\green128\blue128;\red50\green100\blue180;}\viewkind4\uc1\pard\f0\fs18 " & fu & "}"
+        rtf = "{\rtf1\ansi\ansicpg1252\deff0\deflang1033{\fonttbl{\f0\fnil\fcharset0 Lucida Sans Unicode;}}{\colortbl ;\red255\green0\blue0;\red0\green0\blue255;\red0\green128\blue0;\red165\green42\blue42;\red128\green128\blue128;\red50\green100\blue180;}\viewkind4\uc1\pard\f0\fs18 " & rtf & "}"
         ' A quote after a space starts the \cf3 colour and a quote before a space ends it, so a
         ' string is coloured only when it has a space on each side.
-        fu = Replace(fu, " " & Chr(34), "\cf3 " & " " & Chr(34))
-        fu = Replace(fu, Chr(34) & " ", Chr(34) & " \cf0")
-        fu = Replace(fu, "\cf2 ", "")
-        fu = Replace(fu, "\cf0 ", "")
+        rtf = Replace(rtf, " " & Chr(34), "\cf3 " & " " & Chr(34))
+        rtf = Replace(rtf, Chr(34) & " ", Chr(34) & " \cf0")
+        rtf = Replace(rtf, "\cf2 ", "")
+        rtf = Replace(rtf, "\cf0 ", "")
         ' Each line break becomes \par with a \cf0 before it, so string and BTW colours never run
         ' past the end of a line.
-        fu = Replace(fu, Chr(10), "\cf0 \par ")
+        rtf = Replace(rtf, Chr(10), "\cf0 \par ")
         ' Replace compares case-sensitively here, so only upper-case keywords are coloured. A
         ' keyword is also coloured where it appears inside a longer word.
-        fu = Replace(fu, "I HAS A", "\cf2 I HAS A\cf0 ")
-        fu = Replace(fu, "BBR", "\cf2 BBR\cf0 ")
-        fu = Replace(fu, "CYA", "\cf2 CYA\cf0 ")
-        fu = Replace(fu, "YARLY", "\cf2 YARLY\cf0 ")
-        fu = Replace(fu, "MEBBE", "\cf2 MEBBE\cf0 ")
-        fu = Replace(fu, "NOWAY", "\cf2 NOWAY\cf0 ")
-        fu = Replace(fu, "IZ", "\cf2 IZ\cf0 ")
-        fu = Replace(fu, "ITZ", "\cf2 ITZ\cf0 ")
-        fu = Replace(fu, "IM IN YR", "\cf2 IM IN YR\cf0 ")
-        fu = Replace(fu, "IM OUTTA YR", "\cf2 IM OUTTA YR\cf0 ")
-        fu = Replace(fu, "KTHX", "\cf2 KTHX\cf0 ")
-        fu = Replace(fu, "MINVSN", "\cf2 MINVSN\cf0 ")
-        fu = Replace(fu, "!!", "\cf2 !!\cf0 ")
+        rtf = Replace(rtf, "I HAS A", "\cf2 I HAS A\cf0 ")
+        rtf = Replace(rtf, "BBR", "\cf2 BBR\cf0 ")
+        rtf = Replace(rtf, "CYA", "\cf2 CYA\cf0 ")
+        rtf = Replace(rtf, "YARLY", "\cf2 YARLY\cf0 ")
+        rtf = Replace(rtf, "MEBBE", "\cf2 MEBBE\cf0 ")
+        rtf = Replace(rtf, "NOWAY", "\cf2 NOWAY\cf0 ")
+        rtf = Replace(rtf, "IZ", "\cf2 IZ\cf0 ")
+        rtf = Replace(rtf, "ITZ", "\cf2 ITZ\cf0 ")
+        rtf = Replace(rtf, "IM IN YR", "\cf2 IM IN YR\cf0 ")
+        rtf = Replace(rtf, "IM OUTTA YR", "\cf2 IM OUTTA YR\cf0 ")
+        rtf = Replace(rtf, "KTHX", "\cf2 KTHX\cf0 ")
+        rtf = Replace(rtf, "MINVSN", "\cf2 MINVSN\cf0 ")
+        rtf = Replace(rtf, "!!", "\cf2 !!\cf0 ")
         ' The spaces are part of the match, so N is coloured only as a separate word.
-        fu = Replace(fu, " N ", "\cf2  N \cf0 ")
-        fu = Replace(fu, " ANDZ ", "\cf2  ANDZ \cf0 ")
-        fu = Replace(fu, "\cf6 ", "")
-        fu = Replace(fu, "HAI", "\cf6 HAI\cf0 ")
-        fu = Replace(fu, "\cf2 KTHX\cf0 BYE", "\cf6 KTHXBYE\cf0 ")
-        fu = Replace(fu, "CODE", "\cf6 CODE\cf0 ")
-        fu = Replace(fu, "\cf2 KTHX\cf0 CYA", "\cf6 KTHXCYA\cf0 ")
-        fu = Replace(fu, "PWNS", "\cf6 PWNS\cf0 ")
-        fu = Replace(fu, "DO", "\cf6 DO\cf0 ")
-        fu = Replace(fu, "CAN HAS STDIO?", "\cf6 CAN HAS STDIO?\cf0 ")
-        If var = True Then
-            fu = Replace(fu, "VISIBLE", "\cf4 VISIBLE\cf0 ")
-            fu = Replace(fu, "GIMMEH", "\cf4 GIMMEH\cf0 ")
-            fu = Replace(fu, "LOL", "\cf4 LOL\cf0 ")
-            fu = Replace(fu, "WIPEZMEH", "\cf4 WIPEZMEH\cf0 ")
-            fu = Replace(fu, "MEHTEXT", "\cf4 MEHTEXT\cf0 ")
+        rtf = Replace(rtf, " N ", "\cf2  N \cf0 ")
+        rtf = Replace(rtf, " ANDZ ", "\cf2  ANDZ \cf0 ")
+        rtf = Replace(rtf, "\cf6 ", "")
+        rtf = Replace(rtf, "HAI", "\cf6 HAI\cf0 ")
+        rtf = Replace(rtf, "\cf2 KTHX\cf0 BYE", "\cf6 KTHXBYE\cf0 ")
+        rtf = Replace(rtf, "CODE", "\cf6 CODE\cf0 ")
+        rtf = Replace(rtf, "\cf2 KTHX\cf0 CYA", "\cf6 KTHXCYA\cf0 ")
+        rtf = Replace(rtf, "PWNS", "\cf6 PWNS\cf0 ")
+        rtf = Replace(rtf, "DO", "\cf6 DO\cf0 ")
+        rtf = Replace(rtf, "CAN HAS STDIO?", "\cf6 CAN HAS STDIO?\cf0 ")
+        If hasstdio = True Then
+            rtf = Replace(rtf, "VISIBLE", "\cf4 VISIBLE\cf0 ")
+            rtf = Replace(rtf, "GIMMEH", "\cf4 GIMMEH\cf0 ")
+            rtf = Replace(rtf, "LOL", "\cf4 LOL\cf0 ")
+            rtf = Replace(rtf, "WIPEZMEH", "\cf4 WIPEZMEH\cf0 ")
+            rtf = Replace(rtf, "MEHTEXT", "\cf4 MEHTEXT\cf0 ")
         End If
-        fu = Replace(fu, "LIEK", "\cf2 LIEK\cf0 ")
-        fu = Replace(fu, "LIKE", "\cf2 LIKE\cf0 ")
-        fu = Replace(fu, "UP", "\cf2 UP\cf0 ")
-        fu = Replace(fu, "BIGGER THAN", "\cf2 BIGGER THAN\cf0 ")
-        fu = Replace(fu, "BIGR THAN", "\cf2 BIGR THAN\cf0 ")
-        fu = Replace(fu, "SMLR THAN", "\cf2 SMLR THAN\cf0 ")
-        fu = Replace(fu, "SMALLER THAN", "\cf2 SMALLER THAN\cf0 ")
-        fu = Replace(fu, "SAME", "\cf2 SAME\cf0 ")
+        rtf = Replace(rtf, "LIEK", "\cf2 LIEK\cf0 ")
+        rtf = Replace(rtf, "LIKE", "\cf2 LIKE\cf0 ")
+        rtf = Replace(rtf, "UP", "\cf2 UP\cf0 ")
+        rtf = Replace(rtf, "BIGGER THAN", "\cf2 BIGGER THAN\cf0 ")
+        rtf = Replace(rtf, "BIGR THAN", "\cf2 BIGR THAN\cf0 ")
+        rtf = Replace(rtf, "SMLR THAN", "\cf2 SMLR THAN\cf0 ")
+        rtf = Replace(rtf, "SMALLER THAN", "\cf2 SMALLER THAN\cf0 ")
+        rtf = Replace(rtf, "SAME", "\cf2 SAME\cf0 ")
         ' The DO rule above has already split DOWN, so its marked form is matched here.
-        fu = Replace(fu, "\cf6 DO\cf0 WN", "\cf2 DOWN\cf0 ")
-        fu = Replace(fu, "NERFZ", "\cf2 NERFZ\cf0 ")
-        fu = Replace(fu, "TIEMZ", "\cf2 TIEMZ\cf0 ")
-        fu = Replace(fu, "MULTIPLIEZ", "\cf2 MULTIPLIEZ\cf0 ")
-        fu = Replace(fu, "TIMEZ", "\cf2 TIMEZ\cf0 ")
-        fu = Replace(fu, "TIMES", "\cf2 TIMES\cf0 ")
-        fu = Replace(fu, "OVER", "\cf2 OVER\cf0 ")
-        fu = Replace(fu, "DIVIDEZ", "\cf2 DIVIDEZ\cf0 ")
-        fu = Replace(fu, "LIEK", "\cf2 LIEK\cf0 ")
-        fu = Replace(fu, "BTW", "\cf5 BTW")
-        EditorText.Rtf = fu
-        EditorText.SelectionStart = xs
-        EditorText.SelectionLength = xl
+        rtf = Replace(rtf, "\cf6 DO\cf0 WN", "\cf2 DOWN\cf0 ")
+        rtf = Replace(rtf, "NERFZ", "\cf2 NERFZ\cf0 ")
+        rtf = Replace(rtf, "TIEMZ", "\cf2 TIEMZ\cf0 ")
+        rtf = Replace(rtf, "MULTIPLIEZ", "\cf2 MULTIPLIEZ\cf0 ")
+        rtf = Replace(rtf, "TIMEZ", "\cf2 TIMEZ\cf0 ")
+        rtf = Replace(rtf, "TIMES", "\cf2 TIMES\cf0 ")
+        rtf = Replace(rtf, "OVER", "\cf2 OVER\cf0 ")
+        rtf = Replace(rtf, "DIVIDEZ", "\cf2 DIVIDEZ\cf0 ")
+        rtf = Replace(rtf, "LIEK", "\cf2 LIEK\cf0 ")
+        rtf = Replace(rtf, "BTW", "\cf5 BTW")
+        EditorText.Rtf = rtf
+        EditorText.SelectionStart = selstart
+        EditorText.SelectionLength = sellength
     End Sub
     Private Sub ExecuteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExecuteToolStripMenuItem.Click
         StatusLabel.Text = "Writing File..."
